@@ -52,7 +52,7 @@ Module Module1
             Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
             Dim dir2 As IO.DirectoryInfo
             For Each dir2 In dirs 'show all our directories
-                Form1.FolderList.Items.Add(dir2.ToString)
+                Form1.FolderList.Items.Add(dir2.Name)
             Next
         End If
     End Function
@@ -65,7 +65,7 @@ Module Module1
             Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
             Dim dir2 As IO.DirectoryInfo
             For Each dir2 In dirs 'show all our directories
-                FormCopy.FolderList2.Items.Add(dir2.ToString)
+                FormCopy.FolderList2.Items.Add(dir2.Name)
             Next
         End If
     End Function
@@ -109,7 +109,7 @@ Module Module1
                 Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
                 Dim dir2 As IO.DirectoryInfo
                 For Each dir2 In dirs 'showing directories
-                    Form1.FolderList.Items.Add(dir2.ToString) 'show all our directories
+                    Form1.FolderList.Items.Add(dir2.Name) 'show all our directories
                 Next
                 Form1.txtTarget.Text = targetf 'Setting default path to textbox
         End If
@@ -122,7 +122,7 @@ Module Module1
             Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
             Dim dir2 As IO.DirectoryInfo
             For Each dir2 In dirs 'showing directories
-                FormCopy.FolderList2.Items.Add(dir2.ToString) 'show all our directories
+                FormCopy.FolderList2.Items.Add(dir2.Name) 'show all our directories
             Next
             FormCopy.txtTarget2.Text = targetfNew 'Setting default path to textbox
         End If
@@ -200,8 +200,8 @@ Module Module1
         Dim aryFi As IO.FileInfo() = di.GetFiles(ImageTypes)
         Dim fi As IO.FileInfo
         For Each fi In aryFi 'Listing the files
-            Form1.FileList.Items.Add(fi.ToString) 'Add the file list
-            Form1.FileList2.Items.Add(fi.ToString) 'Add the file list2
+            Form1.FileList.Items.Add(fi.Name) 'Add the file list
+            Form1.FileList2.Items.Add(fi.Name) 'Add the file list2
         Next
         ' forward starts at -1 so the first forward step selects index 0. previous starts at the
         ' count, so with 5 files the first back step selects index 4.
