@@ -465,7 +465,7 @@ Module Module1
         If targetImage <> "" Then
             ' This writes over the open file with whatever the picture box holds, including a
             ' watermark.
-            If File.Exists(targetImage) Then Form1.PictureBox1.Image.Save(targetImage)
+            If File.Exists(targetImage) Then Form1.PictureBox1.Image.Save(Path.GetFullPath(targetImage))
         End If
     End Function
     Function ImageSaveAs() As Integer 'Saving image as
@@ -476,7 +476,7 @@ Module Module1
         If targetImage <> "" Then
             ' The new file keeps the extension of the open image and is saved next to it.
             If Not System.IO.File.Exists(SaveFolder & FormWaterMark.txtNameImg.Text & Exten) Then 'checks for existing file
-                Form1.PictureBox1.Image.Save(SaveFolder & FormWaterMark.txtNameImg.Text & Exten) 'Save image if not exists
+                Form1.PictureBox1.Image.Save(Path.GetFullPath(SaveFolder & FormWaterMark.txtNameImg.Text & Exten)) 'Save image if not exists
                 MsgBox("Новото изображение е записано в: " & targetf, MsgBoxStyle.Information, "PicsCopyManager")
                 FormWaterMark.Close()
             Else
