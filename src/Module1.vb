@@ -141,9 +141,10 @@ Module Module1
             Form1.PictureBox1.Image = Nothing 'Clearing the picturebox
         Else
             If System.IO.File.Exists(targetImage) Then  'checking for existing file
-                Dim fs As New FileStream(targetImage, FileMode.Open) 'Opens the image in the picbox
-                Dim img As Image = Image.FromStream(fs)
+                Dim fs As New FileStream(targetImage, FileMode.Open, FileAccess.Read) 'Opens the image in the picbox
+                Dim img As Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(fs.Length))) 'The image reads its stream as long as it lives, so it gets a copy in memory
                 fs.Close()
+                If Form1.PictureBox1.Image IsNot Nothing Then Form1.PictureBox1.Image.Dispose() 'Frees the image shown before
                 Form1.PictureBox1.Image = img
                 Dim Attr As System.IO.FileAttributes
                 Attr = (System.IO.File.GetAttributes(targetImage))
@@ -252,9 +253,10 @@ Module Module1
         End If
     End Function
     Function BrowsePicsPrev() As Integer 'Move to previous image
-        ' Stops at index 0. previous and forward move separately, so each keeps its own position.
+        ' Stops at index 0. Each step sets the other counter too, so both go on from the image shown.
         If previous <> 0 Then
             previous -= 1
+            forward = previous
             Form1.FileList.SelectedIndex = previous
             OpenImage()
         End If
@@ -264,6 +266,7 @@ Module Module1
         If forward >= Form1.FileList.Items.Count - 1 Then
         Else
             forward += 1
+            previous = forward
             Form1.FileList.SelectedIndex = forward
             OpenImage()
         End If

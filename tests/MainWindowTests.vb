@@ -36,12 +36,19 @@ Public Class MainWindowTests
         Assert.StartsWith("Хоризонтална резолюция: ", main.lblDpiH.Text)
         Assert.EndsWith(" KB", main.lblSize.Text)
         Assert.Equal(New Size(200, 100), main.PictureBox1.Image.Size)
-        ' Forward starts before the first image and back after the last.
+        ' Forward starts before the first image, and back steps from where forward stopped.
         main.btnNext.PerformClick()
         main.btnNext.PerformClick()
-        Assert.EndsWith(main.FileList.Items(1).ToString(), main.lblFile.Text)
-        main.btnPrev.PerformClick()
+        main.btnNext.PerformClick()
         Assert.EndsWith(main.FileList.Items(2).ToString(), main.lblFile.Text)
+        main.btnPrev.PerformClick()
+        Assert.EndsWith(main.FileList.Items(1).ToString(), main.lblFile.Text)
+        ' A file that may only be read, here held open for reading by another viewer, still shows.
+        Using other As New FileStream(Path.Combine(main.txtTarget.Text, main.FileList.Items(0).ToString()), FileMode.Open, FileAccess.Read, FileShare.Read)
+            main.FileList.SelectedIndex = 0
+        End Using
+        Assert.EndsWith(main.FileList.Items(0).ToString(), main.lblFile.Text)
+        Assert.Equal(New Size(200, 100), main.PictureBox1.Image.Size)
         Assert.Equal(New Size(420, 385), main.PictureBox1.Size)
         main.TrackBar1.Value = 600
         Fire(main.TrackBar1, "OnScroll")
