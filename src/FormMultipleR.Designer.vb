@@ -58,7 +58,7 @@ Partial Class FormMultipleR
         'comboSeprationI
         '
         Me.comboSeprationI.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.comboSeprationI.Items.AddRange(New Object() {"(без)", "-", "--", "+", "++", "=", "_", "%", "?", "@", "~", "$"})
+        Me.comboSeprationI.Items.AddRange(New Object() {"(без)", "-", "--", "+", "++", "=", "_", "%", "!", "@", "~", "$"})
         Me.comboSeprationI.Location = New System.Drawing.Point(140, 39)
         Me.comboSeprationI.Name = "comboSeprationI"
         Me.comboSeprationI.Size = New System.Drawing.Size(162, 21)

@@ -412,7 +412,7 @@ Module Module1
             Case 7
                 selectTwo = "%"
             Case 8
-                selectTwo = "?"
+                selectTwo = "!"
             Case 9
                 selectTwo = "@"
             Case 10
@@ -459,6 +459,7 @@ Module Module1
                 End If
             End If
         Next
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, "PicsCopyManager") 'A file that could not be renamed
         Form1.FileList.Items.Clear()
         Form1.FileList2.Items.Clear()
         SetImageType()

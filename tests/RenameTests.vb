@@ -26,13 +26,13 @@ Public Class RenameTests
     End Sub
 
     ' Checks every file, then renames them in FormMultipleR with the number after (0) or before (1) the name.
-    Private Sub GroupRename(main As Form1, position As Integer)
+    Private Sub GroupRename(main As Form1, position As Integer, Optional separator As Integer = 1)
         For i = 0 To main.FileList2.Items.Count - 1
             main.FileList2.SetItemChecked(i, True)
         Next
         Later(Sub()
                   My.Forms.FormMultipleR.txtMainName.Text = "Trip"
-                  My.Forms.FormMultipleR.comboSeprationI.SelectedIndex = 1
+                  My.Forms.FormMultipleR.comboSeprationI.SelectedIndex = separator
                   My.Forms.FormMultipleR.comboPositionI.SelectedIndex = position
                   My.Forms.FormMultipleR.txtIndexStartAt.Value = 1
                   My.Forms.FormMultipleR.btnRenameMultiple.PerformClick()
@@ -53,6 +53,9 @@ Public Class RenameTests
         GroupRename(main, 1)
         Assert.Contains("NewRenamed(1)3-Trip.png", Names(folder))
         Assert.Equal(3, Names(folder).Length)
+        ' The separators give names that Windows allows.
+        GroupRename(main, 0, 8)
+        Assert.All(Names(folder), Sub(n) Assert.Equal(-1, n.IndexOfAny("""*/:<>?\|".ToCharArray())))
     End Sub
 
     <Fact>
