@@ -83,6 +83,7 @@ Public Class FormWaterMark
         If Asc(e.KeyChar) = 58 Then e.Handled = True ':
         If Asc(e.KeyChar) = 60 Then e.Handled = True '<
         If Asc(e.KeyChar) = 62 Then e.Handled = True '>
+        If Asc(e.KeyChar) = 63 Then e.Handled = True '?
         If Asc(e.KeyChar) = 92 Then e.Handled = True '\
         If Asc(e.KeyChar) = 124 Then e.Handled = True '|
     End Sub

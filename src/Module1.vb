@@ -367,6 +367,7 @@ Module Module1
                 ' After the folder is made, the target moves into it and its subfolders are
                 ' listed.
                 MkDir(targetfNew & "\" & FormCopy.txtFolderName.Text)
+                If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, "PicsCopyManager") : Exit Function 'The folder was not made, so the target stays
                 targetfNew = targetfNew & "\" & FormCopy.txtFolderName.Text
                 LoadFilesList2()
                 FormCopy.lblExistingFolder.Visible = False
@@ -498,9 +499,8 @@ Module Module1
     Function ShowImgFile() As Integer 'Showing the file
         If targetImage <> "" Then
             Dim Attributes As System.IO.FileAttributes
-            ' Normal replaces every attribute, so flags such as ReadOnly are cleared along with
-            ' Hidden.
-            Attributes = System.IO.FileAttributes.Normal
+            ' Only Hidden is cleared. Flags such as ReadOnly stay.
+            Attributes = System.IO.File.GetAttributes(targetImage) And Not System.IO.FileAttributes.Hidden
             System.IO.File.SetAttributes(targetImage, Attributes)
         End If
     End Function
@@ -526,6 +526,7 @@ Module Module1
         WaterSize = FormWaterMark.ComboBox1.Text
         ' The image is reset to LoadPic first, so the text is drawn on that image and not on top
         ' of an earlier watermark.
+        If Form1.PictureBox1.Image IsNot LoadPic Then Form1.PictureBox1.Image.Dispose() 'Frees the earlier watermark drawing
         Form1.PictureBox1.Image = LoadPic
         PutInPic()
 
@@ -539,7 +540,10 @@ Module Module1
         flag = System.Drawing.Graphics.FromImage(L)
         ' WaterSize is the Arial size in points. The two positions give the top-left corner of the
         ' text in image pixels.
-        flag.DrawString(FormWaterMark.TextBox1.Text, New System.Drawing.Font("Arial", WaterSize, FontStyle.Regular), WaterColor, WaterPosition1, WaterPosition2)
+        Dim WaterFont As New System.Drawing.Font("Arial", WaterSize, FontStyle.Regular)
+        flag.DrawString(FormWaterMark.TextBox1.Text, WaterFont, WaterColor, WaterPosition1, WaterPosition2)
+        WaterFont.Dispose()
+        flag.Dispose()
         Form1.PictureBox1.Image = L
     End Function
 End Module
