@@ -14,11 +14,9 @@ Module Module1
     Public ImageDpi, ImageDpi2 As String
     Public SizeFileFull As String
     Public Path1 As String
-    Public DecimalNumber0 As String
     Public targetToCopy As String
     Public targetFromCopy As String
     Public targetSelect As String
-    Public fullPath As String
     Public CountImage As Double
     Public Selected As Boolean
     Public WaterColor As Brush
@@ -47,8 +45,7 @@ Module Module1
             On Error Resume Next
             Form1.FolderList.Items.Clear()
             ' DrivePachHDD must hold the selected drive before this runs.
-            Dim dir As New System.IO.DirectoryInfo(DrivePachHDD) 'loading the diretory names
-            Dim subdir As New IO.DirectoryInfo(DrivePachHDD)
+            Dim subdir As New IO.DirectoryInfo(DrivePachHDD) 'loading the diretory names
             Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
             Dim dir2 As IO.DirectoryInfo
             For Each dir2 In dirs 'show all our directories
@@ -60,8 +57,7 @@ Module Module1
         If FormCopy.DriversList2.Text <> "" Then 'Checking for driver selection
             On Error Resume Next
             FormCopy.FolderList2.Items.Clear()
-            Dim dir As New System.IO.DirectoryInfo(DrivePachHDD2) 'loading the diretory names
-            Dim subdir As New IO.DirectoryInfo(DrivePachHDD2)
+            Dim subdir As New IO.DirectoryInfo(DrivePachHDD2) 'loading the diretory names
             Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
             Dim dir2 As IO.DirectoryInfo
             For Each dir2 In dirs 'show all our directories
@@ -104,8 +100,7 @@ Module Module1
         SetImageType() 'Loading image types
             If System.IO.Directory.Exists(targetf) Then 'checking for existing directory
                 Form1.FolderList.Items.Clear() 'clearing the list directories
-                Dim dir As New System.IO.DirectoryInfo(targetf) 'loading the diretory names
-                Dim subdir As New IO.DirectoryInfo(targetf)
+                Dim subdir As New IO.DirectoryInfo(targetf) 'loading the diretory names
                 Dim dirs() As IO.DirectoryInfo = subdir.GetDirectories
                 Dim dir2 As IO.DirectoryInfo
                 For Each dir2 In dirs 'showing directories
@@ -167,8 +162,7 @@ Module Module1
         ' Strips the last folder level. "C:\Pics\2020" becomes "C:\Pics", and "C:\Pics" becomes
         ' "C:".
         If targetf & "\" <> DrivePachHDD Then 'Navigation back
-            Dim cutt As String = targetf
-            targetf = cutt.Substring(0, cutt.LastIndexOf("\"))
+            targetf = targetf.Substring(0, targetf.LastIndexOf("\"))
         End If
         ' "C:" plus "\" equals the drive path "C:\", so the result is put back to the drive root
         ' with its trailing separator.
@@ -181,8 +175,7 @@ Module Module1
     Function NavigationBack2() As Integer 'Navigating back for the second Picbox
         On Error Resume Next
         If targetfNew & "\" <> DrivePachHDD2 Then 'Navigation back
-            Dim cutt As String = targetfNew
-            targetfNew = cutt.Substring(0, cutt.LastIndexOf("\"))
+            targetfNew = targetfNew.Substring(0, targetfNew.LastIndexOf("\"))
         End If
         If targetfNew & "\" = DrivePachHDD2 Then targetfNew = DrivePachHDD2 'Exeption of the drive path
         FormCopy.txtTarget2.Text = targetfNew 'Set the parameters of the textboxes
@@ -234,20 +227,17 @@ Module Module1
                 ' that smaller number. 500000 bytes becomes 488.28 and skips the MB and GB
                 ' branches.
                 SizeFileFull = SizeFileFull / 1024
-                DecimalNumber0 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber0, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form1.lblSize.Text = SizeFileFull & " " & "KB"
             End If
             If SizeFileFull >= 1048576 And SizeFileFull <= 1073741823 Then
                 SizeFileFull = SizeFileFull / 1048576
-                DecimalNumber0 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber0, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form1.lblSize.Text = SizeFileFull & " " & "MB"
             End If
             If SizeFileFull > 1073741824 Then
                 SizeFileFull = SizeFileFull / 1073741824
-                DecimalNumber0 = SizeFileFull
-                SizeFileFull = FormatNumber(DecimalNumber0, 2)
+                SizeFileFull = FormatNumber(SizeFileFull, 2)
                 Form1.lblSize.Text = SizeFileFull & " " & "GB"
             End If
         End If
@@ -287,8 +277,7 @@ Module Module1
             For CountItems As Integer = 0 To Form1.FileList2.Items.Count - 1 'loop for checked files antity
                 If Form1.FileList2.GetItemChecked(CountItems) = True Then 'Checking for checked file
                     targetFromCopy = targetf & "\" & Form1.FileList2.Items.Item(CountItems) 'Copy file to...
-                    fullPath = targetf & "\" & Form1.FileList2.Items.Item(CountItems)
-                    Dim fi As String = Path.GetFileName(fullPath)
+                    Dim fi As String = Path.GetFileName(targetFromCopy)
                     targetToCopy = targetSelect & "\" & fi
                     If Not System.IO.File.Exists(targetToCopy) Then
                         System.IO.File.Copy(targetFromCopy, targetToCopy) 'copying image if not exists
