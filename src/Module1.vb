@@ -382,33 +382,33 @@ Module Module1
     End Function
     Function MultipleRename() As Integer 'Rename Multiple files
         On Error Resume Next
-        Dim selectTwo As String
-        ' Any other index leaves selectTwo Nothing, which joins as an empty string.
+        Dim separator As String
+        ' Any other index leaves separator Nothing, which joins as an empty string.
         Select Case FormMultipleR.comboSeprationI.SelectedIndex
             Case 0
-                selectTwo = ""
+                separator = ""
             Case 1
-                selectTwo = "-"
+                separator = "-"
             Case 2
-                selectTwo = "--"
+                separator = "--"
             Case 3
-                selectTwo = "+"
+                separator = "+"
             Case 4
-                selectTwo = "++"
+                separator = "++"
             Case 5
-                selectTwo = "="
+                separator = "="
             Case 6
-                selectTwo = "_"
+                separator = "_"
             Case 7
-                selectTwo = "%"
+                separator = "%"
             Case 8
-                selectTwo = "!"
+                separator = "!"
             Case 9
-                selectTwo = "@"
+                separator = "@"
             Case 10
-                selectTwo = "~"
+                separator = "~"
             Case 11
-                selectTwo = "$"
+                separator = "$"
         End Select
         Dim exten As String
         Dim MToRename As String
@@ -422,10 +422,10 @@ Module Module1
                 ' Index 0 puts the number after the name and index 1 puts it before. Name "Trip",
                 ' separator "-" and start 1 give "Trip-1.jpg" or "1-Trip.jpg".
                 If FormMultipleR.comboPositionI.SelectedIndex = 0 Then
-                    MToRename = FormMultipleR.txtMainName.Text & selectTwo & curentNameNum & exten
+                    MToRename = FormMultipleR.txtMainName.Text & separator & curentNameNum & exten
                 End If
                 If FormMultipleR.comboPositionI.SelectedIndex = 1 Then
-                    MToRename = curentNameNum & selectTwo & FormMultipleR.txtMainName.Text & exten
+                    MToRename = curentNameNum & separator & FormMultipleR.txtMainName.Text & exten
                 End If
                 If System.IO.File.Exists(MFromRename) Then 'checks for existing file
                     ' RenameFile takes only the new file name, so the existence check builds the
@@ -522,17 +522,17 @@ Module Module1
     End Function
     Function PutInPic() As Integer
         On Error Resume Next
-        Dim flag As System.Drawing.Graphics
+        Dim WaterGraphics As System.Drawing.Graphics
         ' Graphics.FromImage fails on indexed pixel formats. Drawing on a new Bitmap copy avoids
         ' that and leaves the source image untouched.
-        Dim L As New Bitmap(Form1.PictureBox1.Image)
-        flag = System.Drawing.Graphics.FromImage(L)
+        Dim WaterImage As New Bitmap(Form1.PictureBox1.Image)
+        WaterGraphics = System.Drawing.Graphics.FromImage(WaterImage)
         ' WaterSize is the Arial size in points. The two positions give the top-left corner of the
         ' text in image pixels.
         Dim WaterFont As New System.Drawing.Font("Arial", WaterSize, FontStyle.Regular)
-        flag.DrawString(FormWaterMark.TextBox1.Text, WaterFont, WaterColor, WaterPosition1, WaterPosition2)
+        WaterGraphics.DrawString(FormWaterMark.TextBox1.Text, WaterFont, WaterColor, WaterPosition1, WaterPosition2)
         WaterFont.Dispose()
-        flag.Dispose()
-        Form1.PictureBox1.Image = L
+        WaterGraphics.Dispose()
+        Form1.PictureBox1.Image = WaterImage
     End Function
 End Module
