@@ -136,9 +136,7 @@ Module Module1
             Form1.PictureBox1.Image = Nothing 'Clearing the picturebox
         Else
             If System.IO.File.Exists(targetImage) Then  'checking for existing file
-                Dim fs As New FileStream(targetImage, FileMode.Open, FileAccess.Read) 'Opens the image in the picbox
-                Dim img As Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(fs.Length))) 'The image reads its stream as long as it lives, so it gets a copy in memory
-                fs.Close()
+                Dim img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(targetImage))) 'Opens the image in the picbox; it reads its stream as long as it lives, so it gets a copy in memory
                 If Form1.PictureBox1.Image IsNot Nothing Then Form1.PictureBox1.Image.Dispose() 'Frees the image shown before
                 Form1.PictureBox1.Image = img
                 Dim Attr As System.IO.FileAttributes
