@@ -29,12 +29,7 @@ Public Class CopyTests
     <Fact>
     Sub NothingCheckedWarnsAndOpensNoDialog()
         Dim main = OpenMain(MakePics())
-        Dim open As String() = Nothing
-        Later(Sub()
-                  open = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToArray()
-                  Answer()
-              End Sub)
-        main.btnCopy.PerformClick()
+        Dim open = FormsOpenedBy(main.btnCopy)
         Assert.Contains("MessageBoxForm", open)
         Assert.DoesNotContain("FormCopy", open)
     End Sub

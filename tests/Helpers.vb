@@ -60,6 +60,17 @@ Friend Module Helpers
         Return Nothing
     End Function
 
+    ' The type names of the forms open while the button's click runs; the message box among them is answered.
+    Function FormsOpenedBy(button As Button) As String()
+        Dim open As String() = Nothing
+        Later(Sub()
+                  open = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToArray()
+                  Answer()
+              End Sub)
+        button.PerformClick()
+        Return open
+    End Function
+
     Function Names(folder As String) As String()
         Return Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n).ToArray()
     End Function

@@ -63,12 +63,7 @@ Public Class RenameTests
         Dim folder = MakePics()
         Dim main = OpenMain(folder)
         main.FileList2.SetItemChecked(0, True)
-        Dim open As String() = Nothing
-        Later(Sub()
-                  open = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToArray()
-                  Answer()
-              End Sub)
-        main.btnMultipleRename.PerformClick()
+        Dim open = FormsOpenedBy(main.btnMultipleRename)
         Assert.Contains("MessageBoxForm", open)
         Assert.DoesNotContain("FormMultipleR", open)
         main.CheckBox1.Checked = True
